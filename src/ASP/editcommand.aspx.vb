@@ -6,6 +6,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Public Class admin_powershellscripts_resets_editcommand_aspx
     Inherits Global.admin_powershellscripts_resets_editcommand
+    Implements System.Web.SessionState.IRequiresSessionState
 
     ''' <summary>
     ''' These three fields are Shared, so all instances of the page share them. Dependency setup

@@ -1,0 +1,6 @@
+CREATE TABLE ScriptCommands (
+    ScriptCommandID INTEGER PRIMARY KEY,
+    Command TEXT,
+    WaitForOutput TEXT,
+    Comment TEXT
+);
