@@ -1,7 +1,7 @@
 Public Class EditCommandTests
     Implements IClassFixture(Of Site)
 
-    Private Const EditPage As String = "/admin/powershellscripts/resets/editcommand.aspx?ScriptCommandID="
+    Friend Const EditPage As String = "/admin/powershellscripts/resets/editcommand.aspx?ScriptCommandID="
     Private ReadOnly Site As Site
     Private ReadOnly Client As HttpClient
 
@@ -62,6 +62,27 @@ Public Class EditCommandTests
         Dim html As String = GetPage("/error/recordnotfound.aspx")
         Assert.Contains("The record you requested could not be found.", html)
         Assert.Contains("Page = /admin/powershellscripts/resets/editcommand.aspx, Method = PopulateFields", html)
+    End Sub
+
+End Class
+
+Public Class PassiveNodeTests
+    Implements IClassFixture(Of PassiveSite)
+
+    Private ReadOnly Site As PassiveSite
+
+    Public Sub New(ByVal Site As PassiveSite)
+        Me.Site = Site
+    End Sub
+
+    <Fact>
+    Public Sub OpenOnAPassiveNodeRendersSaveDisabled()
+        Dim id As Long = Site.AddRow("Get-Process", "PS", "passive")
+
+        Dim html As String = New HttpClient().GetStringAsync(Site.Address & EditCommandTests.EditPage & id).Result
+
+        Assert.Contains("value=""passive""", html)
+        Assert.Contains("<a id=""SaveButton"" class=""aspNetDisabled stLink2_Disabled"">Save</a>", html)
     End Sub
 
 End Class

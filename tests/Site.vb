@@ -5,12 +5,17 @@
 Public Class Site
     Implements IDisposable
 
-    Public ReadOnly Root As String = FindRoot()
+    Public ReadOnly Root As String
     Public ReadOnly Address As String
     Private ReadOnly Server As Process
     Private ReadOnly RowIDs As New List(Of Long)
 
     Public Sub New()
+        Me.New(FindRoot())
+    End Sub
+
+    Protected Sub New(ByVal Root As String)
+        Me.Root = Root
         Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
@@ -34,7 +39,7 @@ Public Class Site
         Throw New TimeoutException("The site did not start at " & Address)
     End Sub
 
-    Private Shared Function FindRoot() As String
+    Protected Shared Function FindRoot() As String
         Dim dir As String = AppContext.BaseDirectory
         Do Until IO.File.Exists(IO.Path.Combine(dir, "start.sh"))
             dir = IO.Path.GetDirectoryName(dir.TrimEnd("/"c))
@@ -64,12 +69,36 @@ Public Class Site
         Return Execute("SELECT Command, WaitForOutput, Comment FROM ScriptCommands WHERE ScriptCommandID = $0", ScriptCommandID).Rows(0)
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         For Each id As Long In RowIDs
             Execute("DELETE FROM ScriptCommands WHERE ScriptCommandID = $0", id)
         Next
         Server.Kill(True)
         Server.WaitForExit()
+    End Sub
+
+End Class
+
+''' <summary>
+''' The site started from a copy of the project whose web.config says that the node is passive.
+''' </summary>
+Public Class PassiveSite
+    Inherits Site
+
+    Public Sub New()
+        MyBase.New(CopyWithPassiveNode())
+    End Sub
+
+    Private Shared Function CopyWithPassiveNode() As String
+        Dim copy As String = IO.Directory.CreateTempSubdirectory().FullName
+        Process.Start(New ProcessStartInfo("bash", {"-c", "cp -r start.sh nginx.conf src stubs ""$0"" && cd ""$0"" && rm -rf src/App_Data/App.db src/bin src/obj stubs/*/bin stubs/*/obj && " &
+            "sed -i 's/""PassiveNode"" value=""False""/""PassiveNode"" value=""True""/' src/web.config", copy}) With {.WorkingDirectory = FindRoot()}).WaitForExit()
+        Return copy
+    End Function
+
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
+        IO.Directory.Delete(Root, True)
     End Sub
 
 End Class
