@@ -28,7 +28,7 @@ Public Class EditCommandTests
         Assert.Contains("value=""list " & tag & """", html)
         Assert.DoesNotContain("Get-Service " & tag, html)
         Assert.Matches("<style type=""text/css"">[^<]*\.requiredField[^<]*</style></head>", html)
-        Assert.Matches("<a id=""SaveButton"" class=""stLink2"" href=""javascript:__doPostBack", html)
+        Assert.Contains("<a id=""SaveButton"" class=""stLink2"" href=""javascript:__doPostBack", html)
     End Sub
 
     <Fact>
