@@ -31,14 +31,11 @@ Partial Class admin_powershellscripts_resets_editcommand
 
     Sub PopulateFields()
 
-        Dim SqlStatement As String = ""
-
-        Dim dt As New DataTable
-        dt = Script.QueryCommands(Request.QueryString("ScriptCommandID"))
+        Dim dt As DataTable = Script.QueryCommands(Request.QueryString("ScriptCommandID"))
 
         If dt.Rows.Count = 0 Then
 
-            HttpContext.Current.Session("FunctionCall") = "Page = " + Page.Request.Url.AbsolutePath + ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name.ToString()
+            HttpContext.Current.Session("FunctionCall") = "Page = " + Page.Request.Url.AbsolutePath + ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Passing False lets the request finish rather than aborting the thread, so dt.Dispose
             ' below still runs.
             Response.Redirect("/error/recordnotfound.aspx", False)
@@ -67,7 +64,7 @@ Partial Class admin_powershellscripts_resets_editcommand
         Dim scriptString As String = "SaveRecord();"
 
         ' Runs only after the update returns without throwing.
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "SaveRecordScript", scriptString.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "SaveRecordScript", scriptString, True)
 
     End Sub
 
